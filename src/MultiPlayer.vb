@@ -148,6 +148,7 @@ Public Class MultiPlayer
             Dim web As WebResponse = request.GetResponse()
             Dim reder As New StreamReader(web.GetResponseStream())
             contenter = reder.ReadToEnd()
+            web.Close()
             webResp = contenter.ToString
 
         Catch e As Exception
