@@ -78,3 +78,40 @@ Module Program
         Throw New TimeoutException(GetType(T).Name & " did not open")
     End Function
 End Module
+
+' The stand-in server, started in this process for the run; players are told apart by their
+' loopback address.
+Module LocalServer
+    Private listener As Net.HttpListener
+    Public Const Me_ As String = "127.0.0.1"
+    Public Const Opponent As String = "127.0.0.2"
+
+    Sub EnsureServer()
+        If listener Is Nothing Then listener = BlackJackServer.Server.Start()
+    End Sub
+
+    Sub StopServer()
+        listener.Close()
+        listener = Nothing
+    End Sub
+
+    Function RoomPath(name As String) As String
+        Return "game/BlackJack/room/" & name & "/"
+    End Function
+
+    ' Sends one HTTP/1.0 request from the given loopback address: a GET, or a POST of action.
+    Function Send(from As String, path As String, Optional action As String = Nothing) As String
+        Using client As New Net.Sockets.TcpClient(New Net.IPEndPoint(Net.IPAddress.Parse(from), 0))
+            client.Connect("127.0.0.1", 8087)
+            Dim body = If(action Is Nothing, "", "action=" & action)
+            Dim head = If(action Is Nothing, "GET", "POST") & " /" & path & " HTTP/1.0" & vbCrLf &
+                "Host: 127.0.0.1:8087" & vbCrLf & "Content-Type: application/x-www-form-urlencoded" & vbCrLf &
+                "Content-Length: " & body.Length & vbCrLf & vbCrLf
+            Dim stream = client.GetStream()
+            Dim bytes = Text.Encoding.ASCII.GetBytes(head & body)
+            stream.Write(bytes, 0, bytes.Length)
+            Dim reply = New IO.StreamReader(stream).ReadToEnd()
+            Return reply.Substring(reply.IndexOf(vbCrLf & vbCrLf) + 4)
+        End Using
+    End Function
+End Module

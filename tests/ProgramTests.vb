@@ -18,4 +18,19 @@ Public Class ProgramTests
         lobby.Invoke(Sub() lobby.Close())
         Assert.True(program.Join(5000))
     End Sub
+
+    <Fact>
+    Public Sub SinglePlayerButtonGoesBackToForm1AndTheProgramKeepsRunning()
+        Dim program = StartProgram()
+        Dim main = OpenForm(Of Form1)()
+        main.Invoke(Sub() main.Button2.PerformClick())
+        Dim lobby = OpenForm(Of MultiPlayer)()
+        lobby.Invoke(Sub() lobby.Button1.PerformClick())
+        Dim back = OpenForm(Of Form1)()
+        Assert.NotSame(main, back)
+        Assert.True(lobby.IsDisposed)
+        Assert.True(program.IsAlive)
+        back.Invoke(Sub() back.Close())
+        Assert.True(program.Join(5000))
+    End Sub
 End Class
