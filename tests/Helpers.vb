@@ -56,9 +56,7 @@ End Module
 Module Program
     ' Runs the program as its own Sub Main does, on a thread of its own, until every form closes.
     Function StartProgram() As Threading.Thread
-        Dim thread As New Threading.Thread(Sub()
-                                               Call New jalriTo.My.MyApplication().Run(New String() {})
-                                           End Sub)
+        Dim thread As New Threading.Thread(Sub() Call New jalriTo.My.MyApplication().Run(New String() {}))
         thread.SetApartmentState(Threading.ApartmentState.STA)
         thread.Start()
         Return thread
@@ -83,7 +81,8 @@ End Module
 ' loopback address.
 Module LocalServer
     Private listener As Net.HttpListener
-    Public Const Me_ As String = "127.0.0.1"
+    ' The lobby's own address, and the second seat's.
+    Public Const Player As String = "127.0.0.1"
     Public Const Opponent As String = "127.0.0.2"
 
     Sub EnsureServer()

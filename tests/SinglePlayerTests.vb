@@ -1,5 +1,4 @@
 Imports System.Drawing
-Imports System.Threading
 Imports jalriTo
 
 Public Class SinglePlayerTests
