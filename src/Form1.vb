@@ -54,7 +54,7 @@ Public Class Form1
     End Function
 
     Dim Deck As New System.Collections.Generic.List(Of String)
-    Dim SingleDeck As String() = {"A", "1", "2", "3", "4", "5", "6", "7", "8", "9", "10", "J", "Q", "K"}
+    Dim SingleDeck As String() = {"A", "2", "3", "4", "5", "6", "7", "8", "9", "10", "J", "Q", "K"}
     Dim SingleCard As String() = {"h", "s", "c", "d"}
     Dim players = 2
     ''' <summary>
@@ -162,9 +162,10 @@ Public Class Form1
                         edge += 1
                     Else
 
-                        ' Indexes 1 to 10 count at face value. Indexes 11 and 12 count as 10.
-                        If value < 11 Then
-                            playerValues(j) += value
+                        ' Indexes 1 to 8 are the two to the nine and count one more than the index.
+                        ' Indexes 9 to 12 (ten, J, Q, K) count as 10.
+                        If value < 9 Then
+                            playerValues(j) += value + 1
                         Else
                             playerValues(j) += 10
                         End If

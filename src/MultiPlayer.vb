@@ -20,7 +20,7 @@ Public Class MultiPlayer
 
     End Function
     Dim inagame As Object = False
-    Dim SingleDeck As String() = {"A", "1", "2", "3", "4", "5", "6", "7", "8", "9", "10", "J", "Q", "K"}
+    Dim SingleDeck As String() = {"A", "2", "3", "4", "5", "6", "7", "8", "9", "10", "J", "Q", "K"}
     Dim SingleCard As String() = {"h", "s", "c", "d"}
     Dim _imageStream(51) As Stream
     Dim _textStreamReader(51) As StreamReader
@@ -286,7 +286,7 @@ Public Class MultiPlayer
                             Next
                         Else
                             ' The number after the suit letter indexes the bitmap array directly,
-                            ' and that array was filled in SingleDeck order. For example, "d11"
+                            ' and that array was filled in SingleDeck order. For example, "d10"
                             ' shows the image loaded from "jalriTo.dJ.bmp", and "h0" shows
                             ' "jalriTo.hA.bmp".
                             Dim mainer As String = Mid(currentValu, 1, 1)

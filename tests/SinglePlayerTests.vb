@@ -33,7 +33,7 @@ Public Class SinglePlayerTests
         For slot = 0 To 4
             If Card(seat, slot) <> "0" Then
                 Dim index = CInt(Card(seat, slot).Substring(1))
-                If index = 0 Then aces += 1 Else total += Math.Min(index, 10)
+                If index = 0 Then aces += 1 Else total += Math.Min(index + 1, 10)
             End If
         Next
         For ace = 1 To aces
@@ -116,21 +116,21 @@ Public Class SinglePlayerTests
     <Fact>
     Public Sub AceCountsElevenUnlessThatPassesTwentyOne()
         OpenTable()
-        SetHand(0, "h0", "s5")
+        SetHand(0, "h0", "s4")
         CallPrivate(form, "reCalculate")
         Assert.Equal("Value: 16", form.Player1.Text)
         Assert.Contains("You have an ace!", form.Label12.Text)
-        SetHand(0, "h0", "s9", "c5")
+        SetHand(0, "h0", "s8", "c4")
         CallPrivate(form, "reCalculate")
         Assert.Equal("Value: 15", form.Player1.Text)
     End Sub
 
     <Fact>
-    Public Sub IndexesElevenAndTwelveCountTen()
+    Public Sub IndexesCountOneMoreAndTenToKingCountTen()
         OpenTable()
-        SetHand(0, "h11", "s12")
+        SetHand(0, "h1", "s8", "c12")
         CallPrivate(form, "reCalculate")
-        Assert.Equal("Value: 20", form.Player1.Text)
+        Assert.Equal("Value: 21", form.Player1.Text)
     End Sub
 
     <Fact>
@@ -171,7 +171,7 @@ Public Class SinglePlayerTests
         OpenTable()
         SetField(form, "gameState", 1)
         SetHand(0, "h2")
-        SetHand(1, "h5", "s4")
+        SetHand(1, "h4", "s3")
         form.Button4.PerformClick()
         Assert.NotEqual("0", Card(1, 2))
 

@@ -124,12 +124,13 @@ Public Class Room
         Stamp += 1
     End Sub
 
-    ' Scores as Form1 does: index 0 is an ace, 11 unless that passes 21, then 1; 11 and 12 count 10.
+    ' Scores as Form1 does: index 0 is an ace, 11 unless that passes 21, then 1; 1 to 8 (the two to
+    ' the nine) count one more than the index; 9 to 12 (ten, J, Q, K) count 10.
     Private Function Total(seat As Integer) As Integer
         Dim sum = 0, aces = 0
         For Each card In Hands(seat)
             Dim index = CInt(card.Substring(1))
-            If index = 0 Then aces += 1 Else sum += Math.Min(index, 10)
+            If index = 0 Then aces += 1 Else sum += Math.Min(index + 1, 10)
         Next
         For ace = 1 To aces
             sum += If(sum + 11 > 21, 1, 11)
