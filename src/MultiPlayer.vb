@@ -433,12 +433,12 @@ Public Class MultiPlayer
             End If
 
             Dim objer As JObject = JObject.Parse(((JObject.Parse(jsone).SelectToken("game").ToString)))
-            ' For type "min", Val("min") is 0, so only the label named Player1 gets the value and
-            ' every other Player label shows Hidden.
+            ' For type "min" only the label of this client's seat (the index from the turn reply
+            ' plus 1) gets the value, and every other Player label shows Hidden.
             If objer.SelectToken("type").ToString = "min" Then
                 For Each ob In Panel5.Controls
                     If (ob.name.ToString.Contains("Player")) Then
-                        If TypeOf ob Is Label And Not Val(ob.name.ToString.Replace("Player", "")) = Val(objer.SelectToken("type").ToString) + 1 Then
+                        If TypeOf ob Is Label And Not Val(ob.name.ToString.Replace("Player", "")) = Val(obj.SelectToken("index").ToString) + 1 Then
                             ob.text = "Value: Hidden"
                         Else
                             ob.text = "Value : " + objer.SelectToken("value").ToString

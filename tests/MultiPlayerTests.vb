@@ -94,34 +94,34 @@ Public Class MultiPlayerTests
     End Sub
 
     <Fact>
-    Public Sub ThePollShowsTheOpponentsMoves()
+    Public Sub ThePollShowsTheOpponentsMovesToTheSecondSeat()
         Dim name = NewName()
-        Send(Player, RoomPath(name) & "start/")
-        Send(Player, RoomPath(name), "deal")
-        Send(Player, RoomPath(name), "deal")
-        Send(Player, RoomPath(name), "hold")
-        Send(Opponent, RoomPath(name) & "join/")
+        Send(Opponent, RoomPath(name) & "start/")
         Send(Opponent, RoomPath(name), "deal")
+        Send(Opponent, RoomPath(name), "deal")
+        Send(Opponent, RoomPath(name), "hold")
+        Send(Player, RoomPath(name) & "join/")
+        Send(Player, RoomPath(name), "deal")
         Connect()
         lobby.TextBox1.Text = name
         lobby.Button11.PerformClick()
         Pump(2000)
 
-        AssertFace(lobby.Card1Table1)
-        AssertFace(lobby.Card2Table1)
+        Assert.Same(Field(lobby, "cardback"), lobby.Card1Table1.Image)
+        Assert.Same(Field(lobby, "cardback"), lobby.Card2Table1.Image)
         Assert.Null(lobby.Card3Table1.Image)
-        Assert.Same(Field(lobby, "cardback"), lobby.Card1Table2.Image)
+        AssertFace(lobby.Card1Table2)
         Assert.Null(lobby.Card2Table2.Image)
         Assert.Equal("Held", lobby.Label15.Text)
         Assert.Equal(Color.Azure, lobby.Label15.BackColor)
         Assert.Equal("Active", lobby.Label16.Text)
         Assert.Equal(Color.Lime, lobby.Label16.BackColor)
-        Assert.Equal(String.Join(vbCrLf, "You have held", "It is your opponent's turn",
-                                 "Your opponent has joined the room", "Your opponent requests a card"), lobby.Label12.Text)
-        Assert.False(lobby.Button4.Enabled)
-        Assert.False(lobby.Button5.Enabled)
-        Assert.StartsWith("Value : ", lobby.Player1.Text)
-        Assert.Equal("Value: Hidden", lobby.Player2.Text)
+        Assert.Equal(String.Join(vbCrLf, "Your opponent has held", "It is your turn",
+                                 "You have joined the room", "You have requested a card"), lobby.Label12.Text)
+        Assert.True(lobby.Button4.Enabled)
+        Assert.True(lobby.Button5.Enabled)
+        Assert.Equal("Value: Hidden", lobby.Player1.Text)
+        Assert.StartsWith("Value : ", lobby.Player2.Text)
         Assert.StartsWith("Tick Rate: ", lobby.Label20.Text)
     End Sub
 
@@ -139,6 +139,8 @@ Public Class MultiPlayerTests
         AssertFace(lobby.Card2Table1)
         lobby.Button5.PerformClick()
         Assert.Equal("Held", lobby.Label15.Text)
+        Assert.StartsWith("Value : ", lobby.Player1.Text)
+        Assert.Equal("Value: Hidden", lobby.Player2.Text)
         Assert.False(lobby.Button4.Enabled)
 
         Send(Opponent, RoomPath(lobby.TextBox1.Text), "hold")

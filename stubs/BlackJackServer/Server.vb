@@ -74,6 +74,7 @@ Public Module Server
 End Module
 
 ' One room: two seats, five card slots each, a deck built as Form1 builds its deck.
+' Replies list the seats in seat order; each seat sees only its own cards until the round is over.
 Public Class Room
     Public ReadOnly Seats(1) As String
     Private ReadOnly Hands() As List(Of String) = {New List(Of String), New List(Of String)}
@@ -155,11 +156,11 @@ Public Class Room
             Case "ts" : Return Stamp.ToString()
             Case "index" : Return seat.ToString()
             Case "gm" : Return Reply(New With {.log = Log.Skip(Math.Max(0, Log.Count - 4))})
-            Case "see" : Return Reply(New With {.state = {Slots(seat, False), Slots(other, Not Over)}})
-            Case "label" : Return Reply(New With {.label = {Labels(seat), Labels(other)}})
+            Case "see" : Return Reply(New With {.state = {Slots(0, seat <> 0 And Not Over), Slots(1, seat <> 1 And Not Over)}})
+            Case "label" : Return Reply(New With {.label = Labels})
             Case "ti" : Return Reply(New With {.turn = Turn, .index = seat})
             Case "value"
-                If Over Then Return Reply(New With {.type = "all", .value = {Total(seat), Total(other)}})
+                If Over Then Return Reply(New With {.type = "all", .value = {Total(0), Total(1)}})
                 Return Reply(New With {.type = "min", .value = Total(seat)})
             Case "deal"
                 If Turn <> seat Then Return "Not your turn"
