@@ -250,6 +250,7 @@ Public Class MultiPlayer
                     result = result.Replace("PINDEX" & i & " has", "You have")
                     result = result.Replace("PINDEX" & i & "'s", "your")
                     result = result.Replace("PINDEX" & i & " requests", "You have requested")
+                    result = result.Replace("PINDEX" & i, "You")
                 Else
                     result = result.Replace("PINDEX" & i & " has", "Your opponent has")
                     result = result.Replace("PINDEX" & i & "'s", "your opponent's")
