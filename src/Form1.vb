@@ -530,11 +530,11 @@ Public Class Form1
         If gameStated = False Then
             Return 0
         End If
-        ' Clears any firstPlay count left over from the opening deal.
+        ' Clears the firstPlay count before each turn. Only the opening deal below sets it.
         firstPlay = 0
         ' Opening deal: the computer takes two cards without triggering scoring.
         If b = 2 Then
-            firstPlay = 3
+            firstPlay = 2
             Dim x As Integer
             For x = 0 To 1
                 deckStack(1)
