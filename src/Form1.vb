@@ -15,37 +15,37 @@ Public Class Form1
 
 
     ''' <summary>
-    ''' Appends a line to the on-screen log in Label12 and repaints at once. With b True it also
+    ''' Appends a line to the on-screen log in Label12 and repaints at once. With pause True it also
     ''' pauses 300 ms so each message stays readable during a chain of automatic moves. Always
     ''' returns 0.
     ''' </summary>
-    Function msgbox(ByVal a As String, Optional ByVal b As Boolean = True)
+    Function msgbox(ByVal message As String, Optional ByVal pause As Boolean = True)
         Dim splitter As String = vbCrLf
 
         Dim words As String() = Split(Label12.Text, splitter)
         Dim i As Integer
-        Dim histor As String = ""
+        Dim history As String = ""
         Console.WriteLine(words.Count)
         ' With more than three lines, only the second to fourth lines are kept before the new line
         ' is added, so the log stays short.
         If words.Count > 3 Then
-            histor = String.Join(vbCrLf, words.Skip(1).Take(3))
+            history = String.Join(vbCrLf, words.Skip(1).Take(3))
         ElseIf words.Count < 2 Then
             words = New String() {}
             For i = 0 To 2 Step 1
                 words = words.Concat(vbCrLf.Split()).ToArray()
             Next
             words = words.Concat(Label12.Text.Split()).ToArray()
-            histor = String.Join(vbCrLf, words)
-            Console.Write(histor)
+            history = String.Join(vbCrLf, words)
+            Console.Write(history)
         End If
 
-        Label12.Text = histor & vbCrLf & a
+        Label12.Text = history & vbCrLf & message
         ' DoEvents lets the label repaint now, because these calls run inside click handlers that
         ' may keep the UI thread busy for a while.
         Application.DoEvents()
 
-        If b = True Then
+        If pause Then
             Threading.Thread.Sleep(300)
             Application.DoEvents()
         End If
@@ -147,9 +147,9 @@ Public Class Form1
         If gameStated = False Then
             Return 0
         End If
-        Dim Counter As Integer = 0
+        Dim playerOneAces As Integer = 0
         For j As Double = 0 To Val(players - 1) Step 1
-            Dim edge = 0
+            Dim aces = 0
             playerValues(j) = 0
             Dim countedCards As Integer = 0
             For i = 0 To 4 Step 1
@@ -157,15 +157,15 @@ Public Class Form1
                     countedCards += 1
                     Dim suit = Mid(playerState(j, i), 1, 1)
                     ' Everything after the suit letter is the index, so "c12" gives 12.
-                    Dim value As Double = Val(Mid(playerState(j, i), 2, (playerState(j, i)).Length))
-                    If value.ToString() = "0" Then
-                        edge += 1
+                    Dim index As Double = Val(Mid(playerState(j, i), 2, (playerState(j, i)).Length))
+                    If index.ToString() = "0" Then
+                        aces += 1
                     Else
 
                         ' Indexes 1 to 8 are the two to the nine and count one more than the index.
                         ' Indexes 9 to 12 (ten, J, Q, K) count as 10.
-                        If value < 9 Then
-                            playerValues(j) += value + 1
+                        If index < 9 Then
+                            playerValues(j) += index + 1
                         Else
                             playerValues(j) += 10
                         End If
@@ -174,7 +174,7 @@ Public Class Form1
                     ' For seat 0 this ends as the number of aces held, which drives the one-time
                     ' ace note.
                     If j = 0 Then
-                        Counter = edge
+                        playerOneAces = aces
                     End If
 
                     If Not playerControl(j) = "Player" Then
@@ -206,7 +206,7 @@ Public Class Form1
                                             If TypeOf ctr Is PictureBox Then
                                                 ' The bitmap arrays are indexed by the same card
                                                 ' index, as loaded in Form1_Load.
-                                                ctr.Image = heartsBitmaped(value)
+                                                ctr.Image = heartsBitmaped(index)
                                                 ctr.SizeMode = PictureBoxSizeMode.StretchImage
                                             End If
                                         End If
@@ -217,7 +217,7 @@ Public Class Form1
                                         If ctr.name.ToString().Contains("Card" & i + 1 & "Table" & j + 1) Then
 
                                             If TypeOf ctr Is PictureBox Then
-                                                ctr.Image = spadesBitmaped(value)
+                                                ctr.Image = spadesBitmaped(index)
                                                 ctr.SizeMode = PictureBoxSizeMode.StretchImage
                                             End If
                                         End If
@@ -228,7 +228,7 @@ Public Class Form1
                                         If ctr.name.ToString().Contains("Card" & i + 1 & "Table" & j + 1) Then
 
                                             If TypeOf ctr Is PictureBox Then
-                                                ctr.Image = clubsBitmaped(value)
+                                                ctr.Image = clubsBitmaped(index)
                                                 ctr.SizeMode = PictureBoxSizeMode.StretchImage
                                             End If
                                         End If
@@ -239,7 +239,7 @@ Public Class Form1
                                         If ctr.name.ToString().Contains("Card" & i + 1 & "Table" & j + 1) Then
 
                                             If TypeOf ctr Is PictureBox Then
-                                                ctr.Image = diamondsBitmaped(value)
+                                                ctr.Image = diamondsBitmaped(index)
                                                 ctr.SizeMode = PictureBoxSizeMode.StretchImage
                                             End If
                                         End If
@@ -272,8 +272,8 @@ Public Class Form1
             ' Aces are scored after all other cards. Each one counts 11 unless that would pass 21,
             ' and then it counts 1. For example, 15 plus one ace gives 16, and 7 plus one ace
             ' gives 18.
-            If Not edge = 0 Then
-                For i = 0 To edge - 1
+            If Not aces = 0 Then
+                For i = 0 To aces - 1
                     If playerValues(j) + 11 > 21 Then
                         playerValues(j) += 1
                     Else
@@ -338,7 +338,7 @@ Public Class Form1
         Next
 
         ' Shown once per round, and only for player 1's aces. It runs without the pause.
-        If Counter > 0 And aceMessage = 0 Then
+        If playerOneAces > 0 And aceMessage = 0 Then
             aceMessage = 1
             msgbox("Note! You have an ace! If your culmative value is more then 10 then the ace will be only worth 1", False)
         End If
@@ -388,24 +388,24 @@ Public Class Form1
     End Function
 
     ''' <summary>
-    ''' Draws into the first empty slot of seat a. When all five slots are full, nothing is drawn.
+    ''' Draws into the first empty slot of the seat. When all five slots are full, nothing is drawn.
     ''' </summary>
-    Function deckStack(a)
+    Function deckStack(seat)
         If gameStated = False Then
             Return 0
         End If
         ' Once the computer has held, any further draws for its seat are ignored.
-        If aiHeld And a > 0 Then
+        If aiHeld And seat > 0 Then
             Return 0
         End If
         For i = 0 To 4 Step 1
-            If playerState(a, i) = "0" Then
+            If playerState(seat, i) = "0" Then
                 ' r runs from 1 to 200 and is scaled onto 0 to Count - 1. With 52 cards, r = 100
                 ' gives 25 and r = 200 gives 51. The card is removed after the draw, so it cannot
                 ' be dealt twice.
                 Dim randomNumber As Double = Math.Floor((GetRandomNumber(1, 200) / 200) * (Deck.Count - 1))
 
-                playerState(a, i) = Deck(randomNumber)
+                playerState(seat, i) = Deck(randomNumber)
                 Deck.RemoveAt(randomNumber)
 
                 ' While firstPlay is positive, a draw only counts it down. It skips scoring and
@@ -425,25 +425,25 @@ Public Class Form1
         Return 0
     End Function
 
-    Function hold(ByVal a)
+    Function hold(ByVal seat)
         ' Player 1 can hold only once per round.
-        If gameStated = False Or (player1State = 1 And a = 0) Then
+        If gameStated = False Or (player1State = 1 And seat = 0) Then
             Return 0
         End If
-        playerHold(a) = True
-        If a = 0 Then
+        playerHold(seat) = True
+        If seat = 0 Then
             player1State = 1
         End If
 
-        If aiHeld = True And a > 0 Then
+        If aiHeld = True And seat > 0 Then
             Return 0
         End If
-        If a > 0 Then
+        If seat > 0 Then
             aiHeld = True
         End If
-        msgbox("Player " & a + 1 & " has held their cards")
+        msgbox("Player " & seat + 1 & " has held their cards")
 
-        If a = 0 Then
+        If seat = 0 Then
             Label15.BackColor = Color.Azure
             Label15.Text = "Held"
         Else
@@ -526,14 +526,14 @@ Public Class Form1
     End Function
 
     Dim firstPlay = 0
-    Function dealai(ByVal b)
+    Function dealai(ByVal count)
         If gameStated = False Then
             Return 0
         End If
         ' Clears the firstPlay count before each turn. Only the opening deal below sets it.
         firstPlay = 0
         ' Opening deal: the computer takes two cards without triggering scoring.
-        If b = 2 Then
+        If count = 2 Then
             firstPlay = 2
             Dim x As Integer
             For x = 0 To 1
@@ -561,19 +561,19 @@ Public Class Form1
         Return hold(1)
     End Function
 
-    Function dealCard(ByVal a, ByVal b)
-        If b = "player" Then
-            b = 0
+    Function dealCard(ByVal count, ByVal seat)
+        If seat = "player" Then
+            seat = 0
         Else
-            b = 1
+            seat = 1
         End If
 
-        For i = 0 To a - 1
-            deckStack(b)
+        For i = 0 To count - 1
+            deckStack(seat)
         Next
-        dealai(a)
+        dealai(count)
         reCalculate()
-        Return a
+        Return count
     End Function
 
     Private Sub Button4_Click(ByVal sender As System.Object, ByVal e As System.EventArgs) Handles Button4.Click
@@ -663,11 +663,11 @@ Public Class Form1
     End Sub
 
     Private Sub Button2_Click(ByVal sender As System.Object, ByVal e As System.EventArgs) Handles Button2.Click
-        Dim Frm1 As New MultiPlayer
-        Frm1.Location = Location
-        Frm1.Show()
+        Dim lobby As New MultiPlayer
+        lobby.Location = Location
+        lobby.Show()
         ' Set again after Show, because the form's start position can move it when it is shown.
-        Frm1.Location = Location
+        lobby.Location = Location
         Close()
 
     End Sub
