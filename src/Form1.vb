@@ -20,9 +20,7 @@ Public Class Form1
     ''' returns 0.
     ''' </summary>
     Function msgbox(ByVal message As String, Optional ByVal pause As Boolean = True)
-        Dim splitter As String = vbCrLf
-
-        Dim words As String() = Split(Label12.Text, splitter)
+        Dim words As String() = Split(Label12.Text, vbCrLf)
         Dim i As Integer
         Dim history As String = ""
         Console.WriteLine(words.Count)
@@ -106,7 +104,7 @@ Public Class Form1
 
         msgbox("Game inititated", True)
         Dim x, i As Integer
-        For j As Object = 0 To players - 1
+        For j As Integer = 0 To players - 1
 
             playerHold(j) = False
             playerValues(j) = 0
@@ -148,7 +146,7 @@ Public Class Form1
             Return 0
         End If
         Dim playerOneAces As Integer = 0
-        For j As Double = 0 To Val(players - 1) Step 1
+        For j As Integer = 0 To players - 1 Step 1
             Dim aces = 0
             playerValues(j) = 0
             Dim countedCards As Integer = 0
@@ -158,7 +156,7 @@ Public Class Form1
                     Dim suit = Mid(playerState(j, i), 1, 1)
                     ' Everything after the suit letter is the index, so "c12" gives 12.
                     Dim index As Double = Val(Mid(playerState(j, i), 2, (playerState(j, i)).Length))
-                    If index.ToString() = "0" Then
+                    If index = 0 Then
                         aces += 1
                     Else
 
@@ -259,8 +257,6 @@ Public Class Form1
                         If ctr.name.ToString().Contains("Card" & i + 1 & "Table" & j + 1) Then
 
                             If TypeOf ctr Is PictureBox Then
-                                ctr.Image = Nothing
-                                ctr.Image = Nothing
                                 ctr.Image = Nothing
                                 ctr.BackColor = Color.Empty
                                 ctr.Invalidate()
@@ -545,13 +541,13 @@ Public Class Form1
         ' at 16 or 17 the computer draws on 20 of them. From 19 upward it always holds.
         If playerValues(1) < 11 Then
             Return deckStack(1)
-        ElseIf playerValues(1) > 10 And playerValues(1) < 13 And Math.Floor(GetRandomNumber(0, 100)) < 95 Then
+        ElseIf playerValues(1) > 10 And playerValues(1) < 13 And GetRandomNumber(0, 100) < 95 Then
             Return deckStack(1)
-        ElseIf playerValues(1) > 12 And playerValues(1) < 16 And Math.Floor(GetRandomNumber(0, 100)) < 80 Then
+        ElseIf playerValues(1) > 12 And playerValues(1) < 16 And GetRandomNumber(0, 100) < 80 Then
             Return deckStack(1)
-        ElseIf playerValues(1) > 15 And playerValues(1) < 18 And Math.Floor(GetRandomNumber(0, 100)) < 20 Then
+        ElseIf playerValues(1) > 15 And playerValues(1) < 18 And GetRandomNumber(0, 100) < 20 Then
             Return deckStack(1)
-        ElseIf playerValues(1) > 17 And playerValues(1) < 19 And Math.Floor(GetRandomNumber(0, 100)) < 3 Then
+        ElseIf playerValues(1) > 17 And playerValues(1) < 19 And GetRandomNumber(0, 100) < 3 Then
             Return deckStack(1)
         ElseIf playerValues(1) > 18 Then
 
