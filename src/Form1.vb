@@ -69,14 +69,14 @@ Public Class Form1
     Dim aiHeld = False
     Dim tempLargest As String
     Dim player1State = 0
-    Dim gameStated = True
+    Dim gameStarted = True
     Dim aceMessage = 0
     Dim eventualWinner = 0
     Dim gameState = 0
 
     ''' <summary>
     ''' Resets every flag and counter for a new round and rebuilds the full 52-card deck. It must
-    ''' run before any deal, because gameStated gates every other action.
+    ''' run before any deal, because gameStarted gates every other action.
     ''' </summary>
     Private Sub populateDeck()
 
@@ -92,7 +92,7 @@ Public Class Form1
         playerControl = {"Player", "Computer"}
 
         player1State = 0
-        gameStated = True
+        gameStarted = True
 
         busted = False
         gameState = 0
@@ -142,7 +142,7 @@ Public Class Form1
     ''' bustHandler reveals it.
     ''' </summary>
     Function reCalculate()
-        If gameStated = False Then
+        If gameStarted = False Then
             Return 0
         End If
         Dim playerOneAces As Integer = 0
@@ -364,7 +364,7 @@ Public Class Form1
 
     ''' <summary>
     ''' Ends the round. All seats are switched to "Player" so the reCalculate call reveals every
-    ''' card. gameStated is cleared last, because reCalculate does nothing once it is False.
+    ''' card. gameStarted is cleared last, because reCalculate does nothing once it is False.
     ''' </summary>
     Function bustHandler()
 
@@ -375,7 +375,7 @@ Public Class Form1
 
         reCalculate()
         markWinner()
-        gameStated = False
+        gameStarted = False
         Return 0
     End Function
 
@@ -387,7 +387,7 @@ Public Class Form1
     ''' Draws into the first empty slot of the seat. When all five slots are full, nothing is drawn.
     ''' </summary>
     Function deckStack(seat)
-        If gameStated = False Then
+        If gameStarted = False Then
             Return 0
         End If
         ' Once the computer has held, any further draws for its seat are ignored.
@@ -423,7 +423,7 @@ Public Class Form1
 
     Function hold(ByVal seat)
         ' Player 1 can hold only once per round.
-        If gameStated = False Or (player1State = 1 And seat = 0) Then
+        If gameStarted = False Or (player1State = 1 And seat = 0) Then
             Return 0
         End If
         playerHold(seat) = True
@@ -511,7 +511,7 @@ Public Class Form1
     End Function
 
     Function aiAutoCheck()
-        If gameStated = False Then
+        If gameStarted = False Then
             Return 0
         End If
         If player1State = 1 Then
@@ -523,7 +523,7 @@ Public Class Form1
 
     Dim firstPlay = 0
     Function dealai(ByVal count)
-        If gameStated = False Then
+        If gameStarted = False Then
             Return 0
         End If
         ' Clears the firstPlay count before each turn. Only the opening deal below sets it.

@@ -30,7 +30,7 @@ Public Class MultiPlayer
     Dim clubsBitmaped(13) As Bitmap
     Dim diamondsBitmaped(13) As Bitmap
     Dim cardback As Bitmap
-    Dim gameStated As Object = True
+    Dim gameStarted As Object = True
     Dim players As Object = 2
     Dim playerControl As Object() = {"Player", "Player"}
     Dim currentValu As Object = ""

@@ -91,7 +91,7 @@ Public Class SinglePlayerTests
 
         form.Button4.PerformClick()
         form.Button5.PerformClick()
-        Assert.False(CBool(Field(form, "gameStated")))
+        Assert.False(CBool(Field(form, "gameStarted")))
         Assert.Contains("Computer's Auto Sequence active", form.Label12.Text)
         Assert.Matches("wins|has won!|draw between", form.Label12.Text)
         Assert.True(form.Label15.Text = "Won" Or form.Label16.Text = "Won" Or
@@ -141,7 +141,7 @@ Public Class SinglePlayerTests
         Assert.Equal("Bust", form.Label15.Text)
         Assert.Equal("Won", form.Label16.Text)
         Assert.Contains("Player 2 has won!", form.Label12.Text)
-        Assert.False(CBool(Field(form, "gameStated")))
+        Assert.False(CBool(Field(form, "gameStarted")))
     End Sub
 
     <Fact>
