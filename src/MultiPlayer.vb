@@ -9,7 +9,7 @@ Public Class MultiPlayer
     ''' </summary>
     Dim room = "false"
     Dim ts = ""
-    Dim tickedOff = 4000
+    Dim requestTimeout = 4000
     Dim objRandom As New System.Random(CInt(System.DateTime.Now.Ticks Mod Integer.MaxValue))
     Function GetRandomNumber(Optional Low As Integer = 1, _
     Optional High As Integer = 100) As Integer
@@ -33,14 +33,14 @@ Public Class MultiPlayer
     Dim gameStarted As Object = True
     Dim players As Object = 2
     Dim playerControl As Object() = {"Player", "Player"}
-    Dim currentValu As Object = ""
+    Dim currentValue As Object = ""
     Dim startedgame As JArray
     Dim startedgamestate As Object = False
     ''' <summary>
     ''' Milliseconds since the Unix epoch. Used as the start of the idle clock.
     ''' </summary>
-    Dim timeC As Object = Int((DateTime.UtcNow - New DateTime(1970, 1, 1)).TotalMilliseconds)
-    Dim intervaled As Object = 500
+    Dim idleSince As Object = Int((DateTime.UtcNow - New DateTime(1970, 1, 1)).TotalMilliseconds)
+    Dim pollInterval As Object = 500
     Public Function getCurrentLinked() As Object
         Dim currentsite = ""
         ' The dropdown index picks the base URL. Any other index leaves it empty, so only the path
@@ -52,7 +52,7 @@ Public Class MultiPlayer
         End If
         Return currentsite
     End Function
-    Private Sub Form1_Load(ByVal sender As System.Object, ByVal e As System.EventArgs) Handles MyBase.Load
+    Private Sub MultiPlayer_Load(ByVal sender As System.Object, ByVal e As System.EventArgs) Handles MyBase.Load
         Try
             'set assembly for resource
             _assembly = Assembly.GetExecutingAssembly()
@@ -114,26 +114,24 @@ Public Class MultiPlayer
 
     End Sub
     ''' <summary>
-    ''' Sends a GET to the selected server plus a path, or a form-encoded POST when b is non-empty.
+    ''' Sends a GET to the selected server plus a path, or a form-encoded POST when postData is non-empty.
     ''' Returns the body text, or "0" after any failure.
     ''' </summary>
-    Function daweb(ByVal a, Optional b = "") As Object
-        Dim contenter As String = ""
+    Function daweb(ByVal path, Optional postData = "") As Object
+        Dim content As String = ""
         Dim webResp As Object
         Try
 
 
-            Dim request As WebRequest = WebRequest.Create(getCurrentLinked() & a)
+            Dim request As WebRequest = WebRequest.Create(getCurrentLinked() & path)
 
             ' The timeout is in milliseconds: 4000 before a room is joined and 1000 after.
-            request.Timeout = tickedOff
-            If Not b = "" Then
+            request.Timeout = requestTimeout
+            If Not postData = "" Then
                 Dim encoding As System.Text.Encoding = System.Text.Encoding.UTF8
                 request.Method = "POST"
 
-                Dim POSTdata As Object = b
-
-                Dim POSTBytes As Object = encoding.GetBytes(POSTdata)
+                Dim POSTBytes As Object = encoding.GetBytes(postData)
 
                 request.ContentType = "application/x-www-form-urlencoded"
 
@@ -145,11 +143,11 @@ Public Class MultiPlayer
                 requestStream.Close()
 
             End If
-            Dim web As WebResponse = request.GetResponse()
-            Dim reder As New StreamReader(web.GetResponseStream())
-            contenter = reder.ReadToEnd()
-            web.Close()
-            webResp = contenter.ToString
+            Dim response As WebResponse = request.GetResponse()
+            Dim reader As New StreamReader(response.GetResponseStream())
+            content = reader.ReadToEnd()
+            response.Close()
+            webResp = content.ToString
 
         Catch e As Exception
             ' A failure also enables Go Back on the status panel.
@@ -165,8 +163,8 @@ Public Class MultiPlayer
         ' Hiding the server choice uncovers the connection status panel while the request runs.
         Panel10.Hide()
 
-        Dim cone = daweb("connect/")
-        If cone.ToString = "Success" Then
+        Dim reply = daweb("connect/")
+        If reply.ToString = "Success" Then
             ' Only the literal reply "Success" moves on to room entry.
             Panel4.Hide()
             TextBox1.Focus()
@@ -187,21 +185,21 @@ Public Class MultiPlayer
         Else
             room = TextBox1.Text
 
-            Dim ro = daweb("game/BlackJack/room/" & room & "/join/")
+            Dim reply = daweb("game/BlackJack/room/" & room & "/join/")
             ' Of the join replies, only "Already in room" opens the game view and starts polling.
             ' Other replies are either shown or ignored.
-            If ro.ToString = "No such room!" Then
-                MsgBox(ro)
-            ElseIf ro = "Already in room" Then
+            If reply.ToString = "No such room!" Then
+                MsgBox(reply)
+            ElseIf reply = "Already in room" Then
                 Label2.Text = "Multiplayer"
                 Timer1.Enabled = True
                 Label19.Text = "Room: " & room
                 Panel3.Show()
                 ' Polls in a room use a shorter timeout so a slow reply blocks the UI for at most
                 ' a second.
-                tickedOff = 1000
-            ElseIf ro = "Room full" Then
-                MsgBox(ro)
+                requestTimeout = 1000
+            ElseIf reply = "Room full" Then
+                MsgBox(reply)
             End If
 
 
@@ -216,12 +214,12 @@ Public Class MultiPlayer
         If TextBox1.Text.Length < 1 Then
             MsgBox("The room must have a value!")
         Else
-            Dim ro = daweb("game/BlackJack/room/" + TextBox1.Text + "/start/")
-            If ro = "Room already exists!" Then
-                MsgBox(ro)
+            Dim reply = daweb("game/BlackJack/room/" + TextBox1.Text + "/start/")
+            If reply = "Room already exists!" Then
+                MsgBox(reply)
                 MsgBox("Join the room instead!")
-            ElseIf ro = "Room Created" Then
-                MsgBox(ro)
+            ElseIf reply = "Room Created" Then
+                MsgBox(reply)
                 ' join reads the room name from the text box again.
                 join()
             End If
@@ -229,22 +227,22 @@ Public Class MultiPlayer
         End If
     End Sub
     Sub updateLog()
-        Dim jsons = daweb("game/BlackJack/room/" & room & "/", "action=gm")
+        Dim reply = daweb("game/BlackJack/room/" & room & "/", "action=gm")
 
         Try
 
 
-            Dim obj = JObject.Parse(jsons)
-            Dim fg = JObject.Parse(obj.SelectToken("game").ToString)
-            Dim fgg = daweb("game/BlackJack/room/" & room & "/", "action=index")
+            Dim obj = JObject.Parse(reply)
+            Dim game = JObject.Parse(obj.SelectToken("game").ToString)
+            Dim ownSeat = daweb("game/BlackJack/room/" & room & "/", "action=index")
             Dim result As String
 
             ' Log entries from the server array are joined one per line.
-            result = String.Join(vbCrLf, fg.SelectToken("log"))
+            result = String.Join(vbCrLf, game.SelectToken("log"))
             For i = 0 To Int(players - 1)
                 ' The index request returns this client's seat, which is compared with the loop
                 ' counter.
-                If i = fgg Then
+                If i = ownSeat Then
                     ' The longer phrases are replaced before the bare "PINDEXn", so they are not
                     ' cut short by the general replacement.
                     result = result.Replace("PINDEX" & i & " has", "You have")
@@ -263,21 +261,21 @@ Public Class MultiPlayer
         End Try
     End Sub
     Sub updateCards()
-        Dim jsons = daweb("game/BlackJack/room/" & room & "/", "action=see")
+        Dim reply = daweb("game/BlackJack/room/" & room & "/", "action=see")
         Try
-            Dim obj = JObject.Parse(jsons)
-            Dim fg = obj.SelectToken("game").SelectToken("state")
+            Dim obj = JObject.Parse(reply)
+            Dim state = obj.SelectToken("game").SelectToken("state")
             For i = 0 To Int(players - 1)
-                For fgg = 0 To 4
+                For slot = 0 To 4
                     ' Each player has five slots. "0" is an empty slot, "op" is a face-down card,
                     ' and anything else is a suit letter plus a number.
-                    currentValu = fg(i)(fgg).ToString
-                    If Not currentValu = "0" Then
-                        If currentValu = "op" Then
+                    currentValue = state(i)(slot).ToString
+                    If Not currentValue = "0" Then
+                        If currentValue = "op" Then
                             For Each ob In Panel3.Controls()
                                 ' Slot and player are 0-based here but 1-based in the control
                                 ' names, e.g. slot 0 of player 1 is Card1Table2.
-                                If (ob.name.ToString.Contains("Card" & (fgg + 1) & "Table" & (i + 1))) Then
+                                If (ob.name.ToString.Contains("Card" & (slot + 1) & "Table" & (i + 1))) Then
                                     If TypeOf ob Is PictureBox Then
                                         ob.Image = cardback
                                         ob.SizeMode = PictureBoxSizeMode.StretchImage
@@ -290,49 +288,49 @@ Public Class MultiPlayer
                             ' and that array was filled in SingleDeck order. For example, "d10"
                             ' shows the image loaded from "jalriTo.dJ.bmp", and "h0" shows
                             ' "jalriTo.hA.bmp".
-                            Dim mainer As String = Mid(currentValu, 1, 1)
-                            Dim ender As Double = Val(Mid(currentValu, 2, currentValu.Length))
-                            For iii = 0 To 3
+                            Dim suit As String = Mid(currentValue, 1, 1)
+                            Dim index As Double = Val(Mid(currentValue, 2, currentValue.Length))
+                            For suitIndex = 0 To 3
 
-                                If mainer = SingleCard(iii) Then
-                                    If mainer = "h" Then
+                                If suit = SingleCard(suitIndex) Then
+                                    If suit = "h" Then
                                         For Each ob In Panel3.Controls()
-                                            If (ob.name.ToString.Contains("Card" & (fgg + 1) & "Table" & (i + 1))) Then
+                                            If (ob.name.ToString.Contains("Card" & (slot + 1) & "Table" & (i + 1))) Then
                                                 If TypeOf ob Is PictureBox Then
-                                                    ob.Image = heartsBitmaped(ender)
+                                                    ob.Image = heartsBitmaped(index)
                                                     ob.SizeMode = PictureBoxSizeMode.StretchImage
                                                 End If
                                             End If
 
                                         Next
                                     End If
-                                    If mainer = "s" Then
+                                    If suit = "s" Then
                                         For Each ob In Panel3.Controls()
-                                            If (ob.name.ToString.Contains("Card" & (fgg + 1) & "Table" & (i + 1))) Then
+                                            If (ob.name.ToString.Contains("Card" & (slot + 1) & "Table" & (i + 1))) Then
                                                 If TypeOf ob Is PictureBox Then
-                                                    ob.Image = spadesBitmaped(ender)
+                                                    ob.Image = spadesBitmaped(index)
                                                     ob.SizeMode = PictureBoxSizeMode.StretchImage
                                                 End If
                                             End If
 
                                         Next
                                     End If
-                                    If mainer = "c" Then
+                                    If suit = "c" Then
                                         For Each ob In Panel3.Controls()
-                                            If (ob.name.ToString.Contains("Card" & (fgg + 1) & "Table" & (i + 1))) Then
+                                            If (ob.name.ToString.Contains("Card" & (slot + 1) & "Table" & (i + 1))) Then
                                                 If TypeOf ob Is PictureBox Then
-                                                    ob.Image = clubsBitmaped(ender)
+                                                    ob.Image = clubsBitmaped(index)
                                                     ob.SizeMode = PictureBoxSizeMode.StretchImage
                                                 End If
                                             End If
 
                                         Next
                                     End If
-                                    If mainer = "d" Then
+                                    If suit = "d" Then
                                         For Each ob In Panel3.Controls()
-                                            If (ob.name.ToString.Contains("Card" & (fgg + 1) & "Table" & (i + 1))) Then
+                                            If (ob.name.ToString.Contains("Card" & (slot + 1) & "Table" & (i + 1))) Then
                                                 If TypeOf ob Is PictureBox Then
-                                                    ob.Image = diamondsBitmaped(ender)
+                                                    ob.Image = diamondsBitmaped(index)
                                                     ob.SizeMode = PictureBoxSizeMode.StretchImage
                                                 End If
                                             End If
@@ -341,14 +339,14 @@ Public Class MultiPlayer
                                     End If
                                     ' Setting the counter past the last suit ends the loop after
                                     ' the first match.
-                                    iii = 4
+                                    suitIndex = 4
                                 End If
                             Next
 
                         End If
                     Else
                         For Each ob In Panel3.Controls()
-                            If (ob.name.ToString.Contains("Card" & (fgg + 1) & "Table" & (i + 1))) Then
+                            If (ob.name.ToString.Contains("Card" & (slot + 1) & "Table" & (i + 1))) Then
                                 If TypeOf ob Is PictureBox Then
                                     ob.Image = Nothing
                                     ob.Image = Nothing
@@ -373,41 +371,41 @@ Public Class MultiPlayer
 
     End Sub
     Sub updateLabel()
-        Dim jsons = daweb("game/BlackJack/room/" & room & "/", "action=label")
+        Dim reply = daweb("game/BlackJack/room/" & room & "/", "action=label")
         Try
 
-            Dim obj = JObject.Parse(jsons)
-            Dim fg = JObject.Parse(obj.SelectToken("game").ToString).SelectToken("label")
-            For i = 0 To fg.Count - 1
+            Dim obj = JObject.Parse(reply)
+            Dim labels = JObject.Parse(obj.SelectToken("game").ToString).SelectToken("label")
+            For i = 0 To labels.Count - 1
                 ' Proper case lets server labels in any letter case match the colour cases below.
-                fg(i) = StrConv(fg(i), VbStrConv.ProperCase)
-                Dim ii As New Label
+                labels(i) = StrConv(labels(i), VbStrConv.ProperCase)
+                Dim statusLabel As New Label
                 ' Entry 0 goes to player 1's status label, and every later entry goes to player
                 ' 2's.
                 If i = 0 Then
-                    ii = Label15
+                    statusLabel = Label15
                 Else
-                    ii = Label16
+                    statusLabel = Label16
                 End If
-                ii.Text = fg(i)
-                If fg(i) = "Active" Then
-                    ii.BackColor = System.Drawing.Color.Lime
-                    ii.ForeColor = System.Drawing.Color.Black
-                ElseIf fg(i) = "Vacant" Then
-                    ii.BackColor = System.Drawing.Color.Transparent
-                    ii.ForeColor = System.Drawing.Color.Black
-                ElseIf fg(i) = "Held" Then
-                    ii.ForeColor = System.Drawing.Color.Black
-                    ii.BackColor = System.Drawing.Color.Azure
-                ElseIf fg(i) = "Lost" Then
-                    ii.ForeColor = System.Drawing.Color.White
-                    ii.BackColor = System.Drawing.Color.Red
-                ElseIf fg(i) = "Won" Then
-                    ii.BackColor = System.Drawing.Color.Green
-                    ii.ForeColor = System.Drawing.Color.White
-                ElseIf fg(i) = "Draw" Then
-                    ii.BackColor = System.Drawing.Color.Yellow
-                    ii.ForeColor = System.Drawing.Color.Black
+                statusLabel.Text = labels(i)
+                If labels(i) = "Active" Then
+                    statusLabel.BackColor = System.Drawing.Color.Lime
+                    statusLabel.ForeColor = System.Drawing.Color.Black
+                ElseIf labels(i) = "Vacant" Then
+                    statusLabel.BackColor = System.Drawing.Color.Transparent
+                    statusLabel.ForeColor = System.Drawing.Color.Black
+                ElseIf labels(i) = "Held" Then
+                    statusLabel.ForeColor = System.Drawing.Color.Black
+                    statusLabel.BackColor = System.Drawing.Color.Azure
+                ElseIf labels(i) = "Lost" Then
+                    statusLabel.ForeColor = System.Drawing.Color.White
+                    statusLabel.BackColor = System.Drawing.Color.Red
+                ElseIf labels(i) = "Won" Then
+                    statusLabel.BackColor = System.Drawing.Color.Green
+                    statusLabel.ForeColor = System.Drawing.Color.White
+                ElseIf labels(i) = "Draw" Then
+                    statusLabel.BackColor = System.Drawing.Color.Yellow
+                    statusLabel.ForeColor = System.Drawing.Color.Black
                 End If
 
             Next
@@ -417,13 +415,13 @@ Public Class MultiPlayer
 
     End Sub
     Sub updateTurn()
-        Dim jsons = daweb("game/BlackJack/room/" & room & "/", "action=ti")
-        Dim jsone = daweb("game/BlackJack/room/" & room & "/", "action=value")
+        Dim turnReply = daweb("game/BlackJack/room/" & room & "/", "action=ti")
+        Dim valueReply = daweb("game/BlackJack/room/" & room & "/", "action=value")
         Try
-            Dim obj As JObject = JObject.Parse(((JObject.Parse(jsons).SelectToken("game").ToString)))
+            Dim turn As JObject = JObject.Parse(((JObject.Parse(turnReply).SelectToken("game").ToString)))
             ' Deal and Hold are enabled only when the server's turn equals this client's index.
             ' Restart is enabled here and never disabled here.
-            If (obj.SelectToken("turn").ToString = obj.SelectToken("index").ToString) Then
+            If (turn.SelectToken("turn").ToString = turn.SelectToken("index").ToString) Then
                 Button4.Enabled = True
                 Button5.Enabled = True
 
@@ -433,16 +431,16 @@ Public Class MultiPlayer
                 Button5.Enabled = False
             End If
 
-            Dim objer As JObject = JObject.Parse(((JObject.Parse(jsone).SelectToken("game").ToString)))
+            Dim values As JObject = JObject.Parse(((JObject.Parse(valueReply).SelectToken("game").ToString)))
             ' For type "min" only the label of this client's seat (the index from the turn reply
             ' plus 1) gets the value, and every other Player label shows Hidden.
-            If objer.SelectToken("type").ToString = "min" Then
+            If values.SelectToken("type").ToString = "min" Then
                 For Each ob In Panel5.Controls
                     If (ob.name.ToString.Contains("Player")) Then
-                        If TypeOf ob Is Label And Not Val(ob.name.ToString.Replace("Player", "")) = Val(obj.SelectToken("index").ToString) + 1 Then
+                        If TypeOf ob Is Label And Not Val(ob.name.ToString.Replace("Player", "")) = Val(turn.SelectToken("index").ToString) + 1 Then
                             ob.text = "Value: Hidden"
                         Else
-                            ob.text = "Value : " + objer.SelectToken("value").ToString
+                            ob.text = "Value : " + values.SelectToken("value").ToString
                         End If
                     End If
                 Next
@@ -450,16 +448,16 @@ Public Class MultiPlayer
 
                 For Each ob In Panel5.Controls
                     If (ob.name.ToString.Contains("Player")) Then
-                        Dim ii As Int32 = 0
-                        For Each edoe In objer.SelectToken("value")
+                        Dim seat As Int32 = 0
+                        For Each seatValue In values.SelectToken("value")
                             ' Otherwise the value is an array ordered by player, matched against
                             ' the number in each label's name minus 1.
-                            If ii = Int(Int(ob.name.ToString.Replace("Player", "")) - 1) Then
-                                ob.text = "Value : " + edoe.ToString
+                            If seat = Int(Int(ob.name.ToString.Replace("Player", "")) - 1) Then
+                                ob.text = "Value : " + seatValue.ToString
                             Else
 
                             End If
-                            ii = ii + 1
+                            seat = seat + 1
                         Next
                     End If
                 Next
@@ -477,37 +475,37 @@ Public Class MultiPlayer
         ' With no room, the timer turns itself off.
         If Not room = "false" Then
 
-            Dim jsones = daweb("game/BlackJack/room/" & room & "/", "action=ts")
-            Dim cT As Double = Int((DateTime.UtcNow - New DateTime(1970, 1, 1)).TotalMilliseconds)
+            Dim stamp = daweb("game/BlackJack/room/" & room & "/", "action=ts")
+            Dim currentTime As Double = Int((DateTime.UtcNow - New DateTime(1970, 1, 1)).TotalMilliseconds)
 
 
             ' Elapsed milliseconds since the last state change are divided by 100 and added to the
             ' poll interval. For example, 20000 ms idle adds 200 ms per tick, so polling slows
             ' while nothing happens.
-            intervaled = intervaled + ((cT - timeC) / 100)
+            pollInterval = pollInterval + ((currentTime - idleSince) / 100)
             ' Poll interval stays within 750 to 4000 ms whatever the elapsed time.
-            If intervaled < 750 Then
-                intervaled = 750
-            ElseIf intervaled > 4000 Then
-                intervaled = 4000
+            If pollInterval < 750 Then
+                pollInterval = 750
+            ElseIf pollInterval > 4000 Then
+                pollInterval = 4000
             End If
-            Me.Timer1.Interval = intervaled
-            Dim ewe = ""
+            Me.Timer1.Interval = pollInterval
+            Dim tickRate = ""
             ' Above 1000 ms the label shows seconds, e.g. 1500 becomes "1.5 seconds".
-            If intervaled > 1000 Then
-                ewe = (intervaled / 1000).ToString + " seconds"
+            If pollInterval > 1000 Then
+                tickRate = (pollInterval / 1000).ToString + " seconds"
             Else
-                ewe = intervaled.ToString + " milliseconds"
+                tickRate = pollInterval.ToString + " milliseconds"
             End If
-            Label20.Text = "Tick Rate: " + ewe
+            Label20.Text = "Tick Rate: " + tickRate
             ' The four refresh requests are sent only when the server's state stamp differs from
             ' the last one seen. Otherwise a tick costs one request.
-            If Not ts = jsones Then
+            If Not ts = stamp Then
                 ' A change resets the interval to its floor and restarts the idle clock, so play
                 ' polls fast again.
-                intervaled = 750
-                timeC = CLng((DateTime.UtcNow - New DateTime(1970, 1, 1)).TotalMilliseconds)
-                ts = jsones
+                pollInterval = 750
+                idleSince = CLng((DateTime.UtcNow - New DateTime(1970, 1, 1)).TotalMilliseconds)
+                ts = stamp
                 updateLog()
                 updateCards()
                 updateLabel()
@@ -530,7 +528,7 @@ Public Class MultiPlayer
             Dim g = daweb("game/BlackJack/room/" & room & "/", "action=deal")
             ' After an action the interval drops to its floor and a poll runs at once, so the
             ' result shows without waiting a tick.
-            intervaled = 750
+            pollInterval = 750
             ticked()
         End If
 
@@ -539,7 +537,7 @@ Public Class MultiPlayer
     Private Sub Button5_Click(ByVal sender As System.Object, ByVal e As System.EventArgs) Handles Button5.Click
         If Not room = "false" Then
             Dim g = daweb("game/BlackJack/room/" & room & "/", "action=hold")
-            intervaled = 750
+            pollInterval = 750
             ticked()
 
         End If
@@ -549,7 +547,7 @@ Public Class MultiPlayer
     Private Sub Button6_Click(ByVal sender As System.Object, ByVal e As System.EventArgs) Handles Button6.Click
         If Not room = "false" Then
             Dim g = daweb("game/BlackJack/room/" & room & "/", "action=new")
-            intervaled = 750
+            pollInterval = 750
             ticked()
 
         End If
