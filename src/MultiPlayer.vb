@@ -147,7 +147,7 @@ Public Class MultiPlayer
             Dim reader As New StreamReader(response.GetResponseStream())
             content = reader.ReadToEnd()
             response.Close()
-            webResp = content.ToString
+            webResp = content
 
         Catch e As Exception
             ' A failure also enables Go Back on the status panel.
@@ -239,7 +239,7 @@ Public Class MultiPlayer
 
             ' Log entries from the server array are joined one per line.
             result = String.Join(vbCrLf, game.SelectToken("log"))
-            For i = 0 To Int(players - 1)
+            For i = 0 To players - 1
                 ' The index request returns this client's seat, which is compared with the loop
                 ' counter.
                 If i = ownSeat Then
@@ -265,7 +265,7 @@ Public Class MultiPlayer
         Try
             Dim obj = JObject.Parse(reply)
             Dim state = obj.SelectToken("game").SelectToken("state")
-            For i = 0 To Int(players - 1)
+            For i = 0 To players - 1
                 For slot = 0 To 4
                     ' Each player has five slots. "0" is an empty slot, "op" is a face-down card,
                     ' and anything else is a suit letter plus a number.
@@ -349,8 +349,6 @@ Public Class MultiPlayer
                             If (ob.name.ToString.Contains("Card" & (slot + 1) & "Table" & (i + 1))) Then
                                 If TypeOf ob Is PictureBox Then
                                     ob.Image = Nothing
-                                    ob.Image = Nothing
-                                    ob.Image = Nothing
                                     ob.BackColor = System.Drawing.Color.Empty
                                     ob.Invalidate()
                                 End If
@@ -379,7 +377,7 @@ Public Class MultiPlayer
             For i = 0 To labels.Count - 1
                 ' Proper case lets server labels in any letter case match the colour cases below.
                 labels(i) = StrConv(labels(i), VbStrConv.ProperCase)
-                Dim statusLabel As New Label
+                Dim statusLabel As Label
                 ' Entry 0 goes to player 1's status label, and every later entry goes to player
                 ' 2's.
                 If i = 0 Then
@@ -418,7 +416,7 @@ Public Class MultiPlayer
         Dim turnReply = daweb("game/BlackJack/room/" & room & "/", "action=ti")
         Dim valueReply = daweb("game/BlackJack/room/" & room & "/", "action=value")
         Try
-            Dim turn As JObject = JObject.Parse(((JObject.Parse(turnReply).SelectToken("game").ToString)))
+            Dim turn As JObject = JObject.Parse(JObject.Parse(turnReply).SelectToken("game").ToString)
             ' Deal and Hold are enabled only when the server's turn equals this client's index.
             ' Restart is enabled here and never disabled here.
             If (turn.SelectToken("turn").ToString = turn.SelectToken("index").ToString) Then
@@ -431,7 +429,7 @@ Public Class MultiPlayer
                 Button5.Enabled = False
             End If
 
-            Dim values As JObject = JObject.Parse(((JObject.Parse(valueReply).SelectToken("game").ToString)))
+            Dim values As JObject = JObject.Parse(JObject.Parse(valueReply).SelectToken("game").ToString)
             ' For type "min" only the label of this client's seat (the index from the turn reply
             ' plus 1) gets the value, and every other Player label shows Hidden.
             If values.SelectToken("type").ToString = "min" Then
@@ -452,7 +450,7 @@ Public Class MultiPlayer
                         For Each seatValue In values.SelectToken("value")
                             ' Otherwise the value is an array ordered by player, matched against
                             ' the number in each label's name minus 1.
-                            If seat = Int(Int(ob.name.ToString.Replace("Player", "")) - 1) Then
+                            If seat = Int(ob.name.ToString.Replace("Player", "")) - 1 Then
                                 ob.text = "Value : " + seatValue.ToString
                             Else
 
@@ -525,7 +523,7 @@ Public Class MultiPlayer
 
     Private Sub Button4_Click(ByVal sender As System.Object, ByVal e As System.EventArgs) Handles Button4.Click
         If Not room = "false" Then
-            Dim g = daweb("game/BlackJack/room/" & room & "/", "action=deal")
+            daweb("game/BlackJack/room/" & room & "/", "action=deal")
             ' After an action the interval drops to its floor and a poll runs at once, so the
             ' result shows without waiting a tick.
             pollInterval = 750
@@ -536,7 +534,7 @@ Public Class MultiPlayer
 
     Private Sub Button5_Click(ByVal sender As System.Object, ByVal e As System.EventArgs) Handles Button5.Click
         If Not room = "false" Then
-            Dim g = daweb("game/BlackJack/room/" & room & "/", "action=hold")
+            daweb("game/BlackJack/room/" & room & "/", "action=hold")
             pollInterval = 750
             ticked()
 
@@ -546,7 +544,7 @@ Public Class MultiPlayer
 
     Private Sub Button6_Click(ByVal sender As System.Object, ByVal e As System.EventArgs) Handles Button6.Click
         If Not room = "false" Then
-            Dim g = daweb("game/BlackJack/room/" & room & "/", "action=new")
+            daweb("game/BlackJack/room/" & room & "/", "action=new")
             pollInterval = 750
             ticked()
 
