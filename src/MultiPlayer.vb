@@ -114,8 +114,8 @@ Public Class MultiPlayer
 
     End Sub
     ''' <summary>
-    ''' Sends a GET to the selected server plus a path, or a form-encoded POST when postData is non-empty.
-    ''' Returns the body text, or "0" after any failure.
+    ''' Sends a GET to the selected server plus a path, or a form-encoded POST when postData is
+    ''' non-empty. Returns the body text, or "0" after any failure.
     ''' </summary>
     Function daweb(ByVal path, Optional postData = "") As Object
         Dim content As String = ""
