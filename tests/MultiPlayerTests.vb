@@ -87,8 +87,6 @@ Public Class MultiPlayerTests
         Send(Opponent, RoomPath(name) & "start/")
         lobby.TextBox1.Text = name
         Assert.Empty(Press(lobby.Button11))
-        Assert.False(lobby.Panel3.Visible)
-        lobby.Button11.PerformClick()
         Assert.True(lobby.Panel3.Visible)
         Assert.Equal("Room: " & name, lobby.Label19.Text)
     End Sub

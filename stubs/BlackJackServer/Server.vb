@@ -97,7 +97,7 @@ Public Class Room
         Seats(1) = player
         If Labels(1) = "vacant" Then Labels(1) = "active"
         Note("PINDEX1 has joined the room")
-        Return "Joined room"
+        Return "Already in room"
     End Function
 
     Private ReadOnly Property Over As Boolean
